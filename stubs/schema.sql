@@ -1,0 +1,2 @@
+CREATE TABLE tblPart (id INTEGER, partnr TEXT);
+CREATE TABLE tblGrid (id INTEGER, propertyid INTEGER, text_val TEXT);
