@@ -3,19 +3,20 @@ Imports Mono.Data.Sqlite
 
 ''' <summary>
 ''' Closes the modal windows that the program opens while a test runs, from a Windows Forms timer
-''' that ticks inside their message loop. The Lizenz dialog gets the test's answer, a message box
-''' is closed, and the caption of each is kept in Captions.
+''' that ticks inside their message loop. The Lizenz dialog and the others get the test's answers
+''' (by default the trial button, and closing), and the caption of each is kept in Captions.
 ''' </summary>
 Friend Class Answerer
     Implements IDisposable
 
     Public ReadOnly Captions As New List(Of String)
-    Private ReadOnly answerLizenz As Action(Of Form)
+    Private ReadOnly answerLizenz, answerOther As Action(Of Form)
     Private ReadOnly answered As New List(Of Form)
     Private WithEvents Timer As New Timer With {.Interval = 50}
 
-    Public Sub New(Optional ByVal answerLizenz As Action(Of Form) = Nothing)
+    Public Sub New(Optional ByVal answerLizenz As Action(Of Form) = Nothing, Optional ByVal answerOther As Action(Of Form) = Nothing)
         Me.answerLizenz = If(answerLizenz, Sub(dialog) Helpers.Click(Helpers.Find(dialog, "Testversion")))
+        Me.answerOther = If(answerOther, Sub(dialog) dialog.Close())
         Timer.Start()
     End Sub
 
@@ -24,7 +25,7 @@ Friend Class Answerer
             If Not f.Modal OrElse answered.Contains(f) Then Continue For
             answered.Add(f)
             Captions.Add(f.Text)
-            If TypeOf f Is Lizenz Then answerLizenz(f) Else f.Close()
+            If TypeOf f Is Lizenz Then answerLizenz(f) Else answerOther(f)
         Next
     End Sub
 
