@@ -36,7 +36,7 @@ End Class
 
 Friend Module Helpers
 
-    ''' <summary>Starts Form1 as the program does, answering what its Load opens.</summary>
+    ''' <summary>Starts Form1 as the program does; an Answerer must run for what its Load opens.</summary>
     Friend Function Start() As Form1
         Dim form As New Form1
         form.Show()
