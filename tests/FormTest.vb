@@ -26,8 +26,7 @@ Public MustInherit Class FormTest
     End Sub
 
     Protected Function StoreFile(ByVal name As String) As String
-        Dim found As String() = Directory.GetFiles(Path.Combine(Work, "config"), name, SearchOption.AllDirectories)
-        Return If(found.Length = 0, Nothing, found(0))
+        Return Directory.GetFiles(Path.Combine(Work, "config"), name, SearchOption.AllDirectories).Single()
     End Function
 
 End Class
