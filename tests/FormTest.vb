@@ -10,7 +10,7 @@ Public MustInherit Class FormTest
 
     <SetUp>
     Public Sub NewFolderAndStore()
-        Work = Path.Combine(Path.GetTempPath(), "easyrenameDK-tests", Guid.NewGuid().ToString())
+        Work = Path.Combine(Path.GetTempPath(), "easyrenameDK-tests-" & Guid.NewGuid().ToString())
         Directory.CreateDirectory(Work)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Work, "config"))
     End Sub
