@@ -97,4 +97,31 @@ Public Class CopyTests
         Assert.That(Copied(), [Is].EquivalentTo({"Daten/a.pdf", "Weblinks/http___example.com_a.lnk"}))
     End Sub
 
+    <Test>
+    Public Sub Button10HandsTheTargetFolderToXdgOpen()
+        Dim opened As String = Path.Combine(Work, "opened")
+        File.WriteAllText(Path.Combine(Work, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > '" & opened & "'" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x " & Path.Combine(Work, "xdg-open")).WaitForExit()
+        Dim given As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Work & ":" & given)
+        Try
+            Using New Answerer
+                Dim form As Form1 = Start()
+                Dim folder As String = Path.Combine(Work, "Ziel Ordner")
+                Directory.CreateDirectory(folder)
+                Find(form, "TextBox6").Text = folder
+                Click(Find(form, "Button10"))
+
+                For wait As Integer = 1 To 100
+                    If File.Exists(opened) Then Exit For
+                    Threading.Thread.Sleep(50)
+                Next
+                Assert.That(File.ReadAllText(opened), [Is].EqualTo(folder & vbLf))
+                Assert.That(Application.OpenForms.Cast(Of Form), Has.Member(form))
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("PATH", given)
+        End Try
+    End Sub
+
 End Class
