@@ -1,4 +1,3 @@
-Imports System.IO
 Imports System.IO.IsolatedStorage
 
 Public Class Lizenz
