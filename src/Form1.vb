@@ -12,7 +12,7 @@ Public Class Form1
     ''' 22 hold up to 20 text_val entries of that part. Column 0 is never written.
     ''' </summary>
     Dim Liste(100, 22) As String    'Liste der Laufenden nummer, Artikelnummer, und 20 mögliche Dokupunkte
-    Dim Artikelbezeichnungen As String()        'Liste der Artikelnummern als Text
+    Dim Artikelbezeichnungen As String() = {}        'Liste der Artikelnummern als Text
     Dim registriert As Boolean = False      'als Vorgabewert initialisiert. Wird durch lizenz_check festgestellt
 
 
@@ -145,6 +145,7 @@ Public Class Form1
         Catch ex As Exception
 
             MessageBox.Show(ex.Message, "Beim Öffnen der Datenbank ist ein Fehler aufgetreten.")
+            Exit Sub
 
         End Try
 
@@ -161,13 +162,15 @@ Public Class Form1
         ds = New DataSet
 
         da.Fill(ds, "tblPart")
+        con.Close()
 
         DataGridView1.DataSource = ds
         DataGridView1.DataMember = "tblPart"
 
-        ' Resetting z starts the list anew. Rows from an earlier run beyond the new z are ignored
-        ' because all loops stop at z-1.
+        ' Resetting z and Liste starts the list anew, with a row for each line of the list, so no
+        ' entry of an earlier run is left.
         z = 0
+        ReDim Liste(Artikelbezeichnungen.Length, 22)
         Dim a As Integer
         For a = 0 To (Artikelbezeichnungen.Length - 1)
 
@@ -215,6 +218,7 @@ Public Class Form1
         Catch ex As Exception
 
             MessageBox.Show(ex.Message, "Beim Öffnen der Datenbank ist ein Fehler aufgetreten.")
+            Exit Sub
 
         End Try
 
@@ -229,6 +233,7 @@ Public Class Form1
 
         ds = New DataSet
         da.Fill(ds, "tblPart")
+        con.Close()
 
         DataGridView2.DataSource = ds
         DataGridView2.DataMember = "tblPart"
@@ -236,12 +241,11 @@ Public Class Form1
         Dim a, b As Integer
         Dim y As Integer
         y = 2
-        ' Each row starts again at column 3, but columns beyond the last match keep any values
-        ' from an earlier run.
+        ' Each row starts again at column 3 and takes at most 20 entries, up to column 22.
         For a = 0 To (z - 1)                                                    ' Durchlaufe Liste mit den gefunden Artikellinummern
             y = 2
             For b = 0 To (ds.Tables(0).Rows.Count - 1)                      ' Durchlaufe Datenbank mit Druckpunkten
-                If Liste(a, 1) = ds.Tables(0).Rows(b)("id").ToString Then     ' wenn beide übereinstimmen
+                If Liste(a, 1) = ds.Tables(0).Rows(b)("id").ToString And y < 22 Then     ' wenn beide übereinstimmen
                     y += 1                                              ' hochzählen damit wir immer richtige Spalte abfrage haben
                     Liste(a, y) = ds.Tables(0).Rows(b)("text_val").ToString      ' und aufzeichnen
                     TextBox5.AppendText(Liste(a, y) & vbNewLine)
@@ -269,22 +273,22 @@ Public Class Form1
                 Exit Sub
             End If
 
-            MyData.TrimStart(" "c)
-            MyData.TrimEnd(" "c)
+            MyData = MyData.TrimStart(" "c)
+            MyData = MyData.TrimEnd(" "c)
             ' The string is converted to a Char here, so the text is split on CR only. The LF that
-            ' then starts each following entry is removed by the Replace at the end of the loop.
+            ' then starts each following entry is trimmed off in the loop.
             Artikelbezeichnungen = MyData.Split(vbCrLf)
             For a = 0 To (Artikelbezeichnungen.Length - 1)
                 TextBox8.AppendText(Artikelbezeichnungen(a))
                 TextBox8.AppendText(vbNewLine)
-                Artikelbezeichnungen(a).TrimEnd(vbLf)
-                Artikelbezeichnungen(a).TrimEnd(vbCr)
-                Artikelbezeichnungen(a).TrimStart(vbLf)
-                Artikelbezeichnungen(a).TrimStart(vbLf)
-                Artikelbezeichnungen(a).TrimStart(vbCr)
-                Artikelbezeichnungen(a).TrimStart(ChrW(14))
-                ' The Replace removes the LF left over from splitting on CR, so the entry can
-                ' match partnr exactly.
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimEnd(vbLf)
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimEnd(vbCr)
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbLf)
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbLf)
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbCr)
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(ChrW(14))
+                ' The Replace removes any LF left inside the entry, so the entry can match partnr
+                ' exactly.
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).Replace(vbLf, "")
             Next
             Cursor.Current = Cursors.Default
@@ -309,19 +313,20 @@ Public Class Form1
         For a = 0 To (z - 1)
             For b = 3 To 22
                 If Liste(a, b) = Nothing Then Continue For
-                If Liste(a, b).Substring(0, 4) = "http" And Liste(a, b).Length > 1 Then
-                    Liste(a, b).TrimStart(" "c)
-                    Liste(a, b).TrimEnd(" "c)
+                If Liste(a, b).StartsWith("http") And Liste(a, b).Length > 1 Then
+                    Liste(a, b) = Liste(a, b).TrimStart(" "c)
+                    Liste(a, b) = Liste(a, b).TrimEnd(" "c)
                     MyArray = Liste(a, b).Split(vbLf)
                     MyArray(0) = MyArray(0).Replace(vbLf, "")
                     Path = MyArray(0).Replace("/", "_")
                     Path = Path.Replace(":", "_")
+                    For Each Zeichen As Char In IO.Path.GetInvalidFileNameChars : Path = Path.Replace(Zeichen, "_") : Next
                     ' The Weblinks subfolder is created on first use, because CreateShortcut needs
                     ' an existing folder.
                     If Not Directory.Exists(TextBox6.Text & "\Weblinks") Then Directory.CreateDirectory(TextBox6.Text & "\Weblinks")
                     MakeShortcut(MyArray(0), TextBox6.Text & "\Weblinks", Path, TextBox6.Text)
                 End If
-                If Liste(a, b).Substring(0, 4) <> "http" And Liste(a, b).Length > 1 Then
+                If Not Liste(a, b).StartsWith("http") And Liste(a, b).Length > 1 Then
                     MyArray = Liste(a, b).Split(vbLf)
                     MyArray(0) = MyArray(0).Replace(vbLf, "")
                     Path2 = MyArray(0).Replace("$(MD_DOCUMENTS)", TextBox1.Text)
@@ -377,24 +382,24 @@ Public Class Form1
                 Exit Sub
             End If
 
-            MyData.TrimStart(" "c)
-            MyData.TrimEnd(" "c)
+            MyData = MyData.TrimStart(" "c)
+            MyData = MyData.TrimEnd(" "c)
             ' The string is converted to a Char here, so the text is split on CR only. The LF that
-            ' then starts each following entry is removed by the Replace at the end of the loop.
+            ' then starts each following entry is trimmed off in the loop.
             Artikelbezeichnungen = MyData.Split(vbCrLf)
             Statusmeldungen.Clear()
             Statusmeldungen.AppendText("Artikel werden eingelesen:" & vbNewLine)
             For a = 0 To (Artikelbezeichnungen.Length - 1)
                 Statusmeldungen.AppendText(Artikelbezeichnungen(a))
                 Statusmeldungen.AppendText(vbNewLine)
-                Artikelbezeichnungen(a).TrimEnd(vbLf)
-                Artikelbezeichnungen(a).TrimEnd(vbCr)
-                Artikelbezeichnungen(a).TrimStart(vbLf)
-                Artikelbezeichnungen(a).TrimStart(vbLf)
-                Artikelbezeichnungen(a).TrimStart(vbCr)
-                Artikelbezeichnungen(a).TrimStart(ChrW(14))
-                ' The Replace removes the LF left over from splitting on CR, so the entry can
-                ' match partnr exactly.
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimEnd(vbLf)
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimEnd(vbCr)
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbLf)
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbLf)
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbCr)
+                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(ChrW(14))
+                ' The Replace removes any LF left inside the entry, so the entry can match partnr
+                ' exactly.
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).Replace(vbLf, "")
             Next
             Cursor.Current = Cursors.Default
@@ -425,8 +430,10 @@ Public Class Form1
         Dim ds As New DataSet
 
         da.Fill(ds, "tblPart")
+        con.Close()
 
         z = 0
+        ReDim Liste(Artikelbezeichnungen.Length, 22)
         Dim w, i As Integer
         For w = 0 To (Artikelbezeichnungen.Length - 1)
 
@@ -473,16 +480,17 @@ Public Class Form1
         Dim ds2 As New DataSet
 
         da2.Fill(ds2, "tblPart")
+        con2.Close()
 
         Dim c, d As Integer
         Dim y As Integer
         y = 2
         For c = 0 To (z - 1)                                                    ' Durchlaufe Liste mit den gefunden Artikellinummern
             y = 2
-            ' Every tblGrid row whose id equals the part id fills the next column. The first match
-            ' goes to column 3 because y is raised from 2 before it is used.
+            ' Every tblGrid row whose id equals the part id fills the next column, up to column 22.
+            ' The first match goes to column 3 because y is raised from 2 before it is used.
             For d = 0 To (ds2.Tables(0).Rows.Count - 1)                      ' Durchlaufe Datenbank mit Druckpunkten
-                If Liste(c, 1) = ds2.Tables(0).Rows(d)("id").ToString Then     ' wenn beide übereinstimmen
+                If Liste(c, 1) = ds2.Tables(0).Rows(d)("id").ToString And y < 22 Then     ' wenn beide übereinstimmen
                     y += 1                                              ' hochzählen damit wir immer richtige Spalte abfrage haben
                     Liste(c, y) = ds2.Tables(0).Rows(d)("text_val").ToString      ' und aufzeichnen
                     Statusmeldungen.AppendText(Liste(c, y) & vbNewLine)
@@ -526,16 +534,17 @@ Public Class Form1
                 If Liste(a, b) = Nothing Then Continue For
                 ' Entries starting with "http" become shortcuts, and all other entries are treated
                 ' as file paths. Both tests read the first four characters.
-                If Liste(a, b).Substring(0, 4) = "http" And Liste(a, b).Length > 1 And weblinks.Checked = True Then
+                If Liste(a, b).StartsWith("http") And Liste(a, b).Length > 1 And weblinks.Checked = True Then
                     Dim MyArray() As String
                     Dim Path As String
-                    Liste(a, b).TrimStart(" "c)
-                    Liste(a, b).TrimEnd(" "c)
+                    Liste(a, b) = Liste(a, b).TrimStart(" "c)
+                    Liste(a, b) = Liste(a, b).TrimEnd(" "c)
                     ' Only the first line of a multi-line text_val is used as the link target.
                     MyArray = Liste(a, b).Split(vbLf)
                     MyArray(0) = MyArray(0).Replace(vbLf, "")
                     Path = MyArray(0).Replace("/", "_")
                     Path = Path.Replace(":", "_")
+                    For Each Zeichen As Char In IO.Path.GetInvalidFileNameChars : Path = Path.Replace(Zeichen, "_") : Next
                     ' The Weblinks subfolder is created on first use, because CreateShortcut needs
                     ' an existing folder.
                     If Not Directory.Exists(TextBox6.Text & "\Weblinks") Then Directory.CreateDirectory(TextBox6.Text & "\Weblinks")
@@ -543,7 +552,7 @@ Public Class Form1
                 End If
                 ' Column b maps to checkbox b-2, so column 3 is Doku1 and column 22 is Doku20. A
                 ' file entry is copied only when its checkbox is ticked.
-                If Liste(a, b).Substring(0, 4) <> "http" And Liste(a, b).Length > 1 And Doku(b - 2) = True Then
+                If Not Liste(a, b).StartsWith("http") And Liste(a, b).Length > 1 And Doku(b - 2) = True Then
                     Dim MyArray() As String
                     Dim Path2 As String
                     Dim artikelvomweg As String

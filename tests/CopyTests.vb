@@ -27,7 +27,7 @@ Public Class CopyTests
     Public Sub Button9CopiesTheListedPartsFilesAndMakesTheirWebLinks()
         Using answers As New Answerer
             Dim form As Form1 = StartOn({"PART-0001", "PART-0002", "ABCD", "PART-9999"},
-                                        {"PART-0001", "$(MD_DOCUMENTS)\Daten\a.pdf", "http://example.com/a"},
+                                        {"PART-0001", "$(MD_DOCUMENTS)\Daten\a.pdf", "http://example.com/a", "n/a"},
                                         {"PART-0002", "$(MD_DOCUMENTS)\Daten\Tief\b.pdf"},
                                         {"ABCD", "$(MD_DOCUMENTS)\d.pdf"},
                                         {"PART-0003", "$(MD_DOCUMENTS)\c.pdf"})
@@ -42,12 +42,29 @@ Public Class CopyTests
 
     <Test>
     Public Sub TheTrialStopsAfterTwentyMatchedParts()
-        Dim parts As String()() = Enumerable.Range(1, 21).Select(Function(n) {"PART-" & n.ToString("0000"), "$(MD_DOCUMENTS)\" & n.ToString("00") & ".pdf"}).ToArray()
+        ' More parts than the 101 rows that Liste first holds.
+        Dim parts As String()() = Enumerable.Range(1, 102).Select(Function(n) {"PART-" & n.ToString("0000"), "$(MD_DOCUMENTS)\" & n.ToString("000") & ".pdf"}).ToArray()
         Using New Answerer
             Dim form As Form1 = StartOn(parts.Select(Function(p) p(0)).ToArray(), parts)
             Click(Find(form, "Button9"))
         End Using
-        Assert.That(Copied(), [Is].EquivalentTo(Enumerable.Range(1, 20).Select(Function(n) n.ToString("00") & ".pdf")))
+        Assert.That(Copied(), [Is].EquivalentTo(Enumerable.Range(1, 20).Select(Function(n) n.ToString("000") & ".pdf")))
+    End Sub
+
+    <Test>
+    Public Sub EachRunKeepsTwentyEntriesOfItsOwnParts()
+        Dim entries As String() = Enumerable.Range(1, 21).Select(Function(n) "$(MD_DOCUMENTS)\" & n.ToString("00") & ".pdf").ToArray()
+        Using answers As New Answerer
+            Dim form As Form1 = StartOn({"PART-0001"}, {"PART-0001"}.Concat(entries).ToArray(), {"PART-0002", "$(MD_DOCUMENTS)\Neu\c.pdf"})
+            Click(Find(form, "Button9"))
+            Assert.That(Copied(), Has.Length.EqualTo(20))
+
+            Directory.Delete(Target, True)
+            File.WriteAllText(Path.Combine(Work, "list.txt"), "PART-0002" & vbCrLf)
+            Click(Find(form, "Button9"))
+            Assert.That(Copied(), [Is].EqualTo({"Neu/c.pdf"}))
+            Assert.That(answers.Captions.Last(), [Is].EqualTo("Alles OK"))
+        End Using
     End Sub
 
     <Test>
@@ -78,6 +95,7 @@ Public Class CopyTests
             Dim form As Form1 = StartOn({"PART-0002", "PART-9999"},
                                         {"PART-0001", "$(MD_DOCUMENTS)\a.pdf"},
                                         {"PART-0002", "$(MD_DOCUMENTS)\b.pdf", "http://example.com/b"})
+            Click(Find(form, "Button5"))
             Click(Find(form, "Button7"))
             Click(Find(form, "Button5"))
             Assert.That(Find(form, "TextBox4").Text, [Is].EqualTo("2   PART-0002" & vbCrLf))
@@ -87,9 +105,22 @@ Public Class CopyTests
     End Sub
 
     <Test>
+    Public Sub Button5AndButton6ShowAMissingDatabaseAndStop()
+        Using answers As New Answerer
+            Dim form As Form1 = StartOn({"PART-0001"}, {"PART-0001", "$(MD_DOCUMENTS)\a.pdf"})
+            Click(Find(form, "Button7"))
+            Click(Find(form, "Button5"))
+            Find(form, "TextBox2").Text = Path.Combine(Work, "missing.mdb")
+            Click(Find(form, "Button5"))
+            Click(Find(form, "Button6"))
+            Assert.That(answers.Captions, Has.Exactly(2).EqualTo("Beim Öffnen der Datenbank ist ein Fehler aufgetreten."))
+        End Using
+    End Sub
+
+    <Test>
     Public Sub Button8CopiesEveryEntry()
         Using New Answerer
-            Dim form As Form1 = StartOn({"PART-0001"}, {"PART-0001", "$(MD_DOCUMENTS)\Daten\a.pdf", "http://example.com/a"})
+            Dim form As Form1 = StartOn({"PART-0001"}, {"PART-0001", "$(MD_DOCUMENTS)\Daten\a.pdf", "http://example.com/a", "n/a"})
             For Each button As String In {"Button7", "Button5", "Button6", "Button8"}
                 Click(Find(form, button))
             Next
