@@ -683,7 +683,7 @@ Public Class Form1
     ''' disabled and ticked, so an unregistered user keeps every document type and weblinks
     ''' selected.
     ''' </summary>
-    Private Sub Form1_Opend(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Form1_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         If registriert Then
             weblinks.Enabled = True
             Doku1.Enabled = True
