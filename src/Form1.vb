@@ -284,7 +284,6 @@ Public Class Form1
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimEnd(vbLf)
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimEnd(vbCr)
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbLf)
-                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbLf)
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbCr)
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(ChrW(14))
                 ' The Replace removes any LF left inside the entry, so the entry can match partnr
@@ -394,7 +393,6 @@ Public Class Form1
                 Statusmeldungen.AppendText(vbNewLine)
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimEnd(vbLf)
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimEnd(vbCr)
-                Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbLf)
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbLf)
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(vbCr)
                 Artikelbezeichnungen(a) = Artikelbezeichnungen(a).TrimStart(ChrW(14))
